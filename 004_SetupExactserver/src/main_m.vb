@@ -189,4 +189,20 @@ err_t:
 
     End Sub
 
+    ''' <summary>
+    ''' True when the first line of server_p.ini beside the setup program names an existing folder.
+    ''' </summary>
+    Public Function server_chk() As Boolean
+        Dim server_path As String
+        server_chk = False
+        On Error GoTo err_t
+        Dim sr As New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath + "\server_p.ini", System.Text.Encoding.Default)
+        server_path = sr.ReadLine()
+        sr.Close()
+        server_chk = System.IO.Directory.Exists(server_path)
+        Exit Function
+err_t:
+        On Error Resume Next
+    End Function
+
 End Module
