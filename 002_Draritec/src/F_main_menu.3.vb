@@ -69,7 +69,7 @@ On Error Resume Next
     End Sub
     Private Sub TM_restart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TM_restart.Click
 On Error Resume Next
-        ExactMenu_restart()
+        ExactMenu_restart("", True, False)
     End Sub
     Private Sub ExactMenu終了ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExactMenu終了ToolStripMenuItem.Click
         end_pro()

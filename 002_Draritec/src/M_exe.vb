@@ -108,11 +108,11 @@ L0:
                 On Error GoTo l1
                 If Server_ip_chk(paso_nget(v3)) = True Then
                     If System.IO.File.Exists(v3) Then
-                        ' Errors from excel_exe_p are swallowed and the routine leaves without a
+                        ' Errors from excel_open are swallowed and the routine leaves without a
                         ' message.
                         On Error Resume Next
                         Err.Clear()
-                        excel_exe_p(v3)
+                        excel_open(v3)
                         If Err.Number <> 0 Then Exit Sub
                     Else
                         MsgBox(v3 & "　のExcelファイルが見つかりません。Case1")

@@ -172,8 +172,10 @@ Module M_main
 
     Public zhconv_disable As Boolean '単発が使用できないフラグ
 
+    Public dg_rown As Integer 'F_DataGrid1でクリックした行
+    Public dg_cl As Boolean '行を選択した
 
     Sub Main()
-
+        Application.Run(F_main_menu)
     End Sub
 End Module

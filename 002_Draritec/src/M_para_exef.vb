@@ -178,7 +178,7 @@ ex2:
 
         excel_exetf = copatht(bun_n, kou_n, 8) & "\" & copatht(bun_n, kou_n, 9)
 
-        ' Only names ending in ".xls" go to excel_exe_p. Others, including ".xlsx", are opened by
+        ' Only names ending in ".xls" go to excel_open. Others, including ".xlsx", are opened by
         ' the shell with their associated program.
         If Right(excel_exetf, 4).ToLower <> ".xls" Then
 
@@ -196,7 +196,7 @@ ex2:
 
             Err.Clear()
 
-            excel_exe_p(excel_exetf)
+            excel_open(excel_exetf)
 
             If Err.Number <> 0 Then
 
