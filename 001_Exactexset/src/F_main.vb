@@ -941,7 +941,7 @@ L0:
         End If
 
         If save_not = True And adm_f = False Then
-            CB_syourai.Checked = False
+            CB_syourai.Checked = True
         End If
 
         Exit Sub

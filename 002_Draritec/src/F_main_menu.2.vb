@@ -43,8 +43,8 @@ Partial Public Class F_main_menu
             ' tick show it at the configured position.
             menu_show = True
             Me.Visible = True
-            F_sysmen.TopMost = True
-            F_sysmen.Show()
+            F_system_set.TopMost = True
+            F_system_set.Show()
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
 
@@ -675,7 +675,16 @@ ERR:
     End Sub
 
 
-    Private Sub TS101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TS101.Click
+    Private Sub TS101_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TS101.Click, _
+        TS102.Click, TS103.Click, TS104.Click, TS105.Click, TS106.Click, TS107.Click, TS108.Click, TS109.Click, TS110.Click, TS111.Click, TS112.Click, TS113.Click, TS114.Click, TS115.Click, TS116.Click, TS117.Click, TS118.Click, TS119.Click, _
+        TS200.Click, TS201.Click, TS202.Click, TS203.Click, TS204.Click, TS205.Click, TS206.Click, TS207.Click, TS208.Click, TS209.Click, TS210.Click, TS211.Click, TS212.Click, TS213.Click, TS214.Click, TS215.Click, TS216.Click, TS217.Click, TS218.Click, TS219.Click, _
+        TS300.Click, TS301.Click, TS302.Click, TS303.Click, TS304.Click, TS305.Click, TS306.Click, TS307.Click, TS308.Click, TS309.Click, TS310.Click, TS311.Click, TS312.Click, TS313.Click, TS314.Click, TS315.Click, TS316.Click, TS317.Click, TS318.Click, TS319.Click, _
+        TS400.Click, TS401.Click, TS402.Click, TS403.Click, TS404.Click, TS405.Click, TS406.Click, TS407.Click, TS408.Click, TS409.Click, TS410.Click, TS411.Click, TS412.Click, TS413.Click, TS414.Click, TS415.Click, TS416.Click, TS417.Click, TS418.Click, TS419.Click, _
+        TS500.Click, TS501.Click, TS502.Click, TS503.Click, TS504.Click, TS505.Click, TS506.Click, TS507.Click, TS508.Click, TS509.Click, TS510.Click, TS511.Click, TS512.Click, TS513.Click, TS514.Click, TS515.Click, TS516.Click, TS517.Click, TS518.Click, TS519.Click, _
+        TS600.Click, TS601.Click, TS602.Click, TS603.Click, TS604.Click, TS605.Click, TS606.Click, TS607.Click, TS608.Click, TS609.Click, TS610.Click, TS611.Click, TS612.Click, TS613.Click, TS614.Click, TS615.Click, TS616.Click, TS617.Click, TS618.Click, TS619.Click, _
+        TS700.Click, TS701.Click, TS702.Click, TS703.Click, TS704.Click, TS705.Click, TS706.Click, TS707.Click, TS708.Click, TS709.Click, TS710.Click, TS711.Click, TS712.Click, TS713.Click, TS714.Click, TS715.Click, TS716.Click, TS717.Click, TS718.Click, TS719.Click, _
+        TS800.Click, TS801.Click, TS802.Click, TS803.Click, TS804.Click, TS805.Click, TS806.Click, TS807.Click, TS808.Click, TS809.Click, TS810.Click, TS811.Click, TS812.Click, TS813.Click, TS814.Click, TS815.Click, TS816.Click, TS817.Click, TS818.Click, TS819.Click, _
+        TS900.Click, TS901.Click, TS902.Click, TS903.Click, TS904.Click, TS905.Click, TS906.Click, TS907.Click, TS908.Click, TS909.Click, TS910.Click, TS911.Click, TS912.Click, TS913.Click, TS914.Click, TS915.Click, TS916.Click, TS917.Click, TS918.Click, TS919.Click
         On Error Resume Next
         Call click_ex(1, sender.name)
     End Sub

@@ -40,7 +40,7 @@ Err0:
         Dim i As Integer
 
         On Error GoTo Err0
-        If System.IO.File.Exists(sys_path_sel & "\Fbunrui.csv") Then
+        If System.IO.File.Exists(If(mode_f, sys_path, sys_pathl) & "\Fbunrui.csv") Then
             Dim sys_path_t As String
             If mode_f Then
                 sys_path_t = sys_path

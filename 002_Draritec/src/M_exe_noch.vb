@@ -133,7 +133,7 @@ Module M_exe_noch
                 Else
                     Dim mae_word As String = Right(v3, Len(v3) - InStrRev(v3, "\"))
                     ' Code 6 (folder) is set only when the last part of the path has no dot.
-                    If zero_chk((ff), mm112, mmx) And InStr(mae_word, ".") = 0 Then
+                    If zero_chk((ff), mm112, mmx, mode_f) And InStr(mae_word, ".") = 0 Then
                         If ff = True Then
                             If mode_f = True Then
                                 M_main.koumoku_di(mm112, mmx) = 6
@@ -147,7 +147,7 @@ Module M_exe_noch
                                 M_main.Fkoumoku_dil(mm112, mmx) = 6
                             End If
                         End If
-                    ElseIf zero_chk(ff, mm112, mmx) Then
+                    ElseIf zero_chk(ff, mm112, mmx, mode_f) Then
                         If Right(v3, 3).ToLower = "exe" Or Right(v3, 3).ToLower = "com" Then GoTo L0
                         If System.IO.File.Exists(v3) Then
                         End If
@@ -166,11 +166,13 @@ L0:
 l1:
         On Error Resume Next
     End Sub
-    Function zero_chk(ByVal ff As Boolean, ByVal bun_n As Integer, ByVal kou_n As Integer)
+    Function zero_chk(ByVal ff As Boolean, ByVal bun_n As Integer, ByVal kou_n As Integer, ByVal mode_f As Boolean)
         ' If an index is out of range, the error is skipped and the result stays False.
         On Error Resume Next
         zero_chk = False
-        If ff = True And M_main.koumoku_di(bun_n, kou_n) = 0 Then zero_chk = True
-        If ff = False And M_main.Fkoumoku_di(bun_n, kou_n) = 0 Then zero_chk = True
+        If ff = True And mode_f = True And M_main.koumoku_di(bun_n, kou_n) = 0 Then zero_chk = True
+        If ff = False And mode_f = True And M_main.Fkoumoku_di(bun_n, kou_n) = 0 Then zero_chk = True
+        If ff = True And mode_f = False And M_main.koumoku_dil(bun_n, kou_n) = 0 Then zero_chk = True
+        If ff = False And mode_f = False And M_main.Fkoumoku_dil(bun_n, kou_n) = 0 Then zero_chk = True
     End Function
 End Module

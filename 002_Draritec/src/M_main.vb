@@ -18,6 +18,25 @@ Module M_main
 
     Public menu_edit_pass_f As Boolean
 
+    ''' <summary>
+    ''' Asks for the password. Cancel or a wrong entry gives False; the callers show the NG notice.
+    ''' </summary>
+    Public Function pass_chk() As Boolean
+        On Error Resume Next
+        pass_chk = (InputBox("パスワードを入力して下さい。", "Exact Menu") = pass_w)
+    End Function
+
+    ''' <summary>
+    ''' Shows the SHA-256 (Base64) of the typed text in a box it can be copied from. Nothing reads
+    ''' the result back.
+    ''' </summary>
+    Public Sub angoka()
+        On Error Resume Next
+        Dim s As String = InputBox("暗号化する文字列を入力して下さい。", "暗号化")
+        If s = "" Then Exit Sub
+        InputBox("暗号化した文字列です。", "暗号化", Convert.ToBase64String(New System.Security.Cryptography.SHA256Managed().ComputeHash(System.Text.Encoding.GetEncoding("shift_jis").GetBytes(s))))
+    End Sub
+
     Public sv_err_mes_f As Boolean
 
     Public bunrui_d() As String

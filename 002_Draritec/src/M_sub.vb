@@ -1185,9 +1185,9 @@ E_LP:
             str_a = ipath(mode_f, True, 6, 17)
             If str_a <> "" Then F_main_menu.TS617.Image = System.Drawing.Image.FromFile(str_a)
             str_a = ipath(mode_f, True, 6, 18)
-            If str_a <> "" Then F_main_menu.TS619.Image = System.Drawing.Image.FromFile(str_a)
-            str_a = ipath(mode_f, True, 6, 19)
             If str_a <> "" Then F_main_menu.TS618.Image = System.Drawing.Image.FromFile(str_a)
+            str_a = ipath(mode_f, True, 6, 19)
+            If str_a <> "" Then F_main_menu.TS619.Image = System.Drawing.Image.FromFile(str_a)
 
             str_a = ipath(mode_f, True, 7, 0)
             If str_a <> "" Then F_main_menu.TS700.Image = System.Drawing.Image.FromFile(str_a)
