@@ -11,5 +11,5 @@ if [ "${1:-}" = test ]; then
   dotnet build -nologo -v q tests/Tests.vbproj
   export WINROOT="$PWD/winroot/test"
   . stubs/winrun
-  xvfb-run -a -s "-noreset -screen 0 1280x800x24" dotnet test --no-build tests/Tests.vbproj
+  xvfb-run -a -s "-noreset -screen 0 1280x800x24" dotnet test --no-build --logger "console;verbosity=normal" tests/Tests.vbproj -- RunConfiguration.TestSessionTimeout=2400000
 fi

@@ -341,6 +341,7 @@ Partial Class F_menu_edit
         Me.Controls.Add(Me.Label1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "F_menu_edit"
+        Me.ShowInTaskbar = False
         Me.Text = "メニュー個別表示(編集)"
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()

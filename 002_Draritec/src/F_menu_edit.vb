@@ -9,7 +9,6 @@ Public Class F_menu_edit
     Private Sub F_menu_edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo L0
         Me.TopMost = True
-        Me.ShowInTaskbar = False
         If dg_cl = False Then
             Emsg_t = "メニュー全体表示で、編集する項目の行をクリックして下さい。"
             Exact_mbs = Not emenucl_f

@@ -350,6 +350,7 @@ Partial Class F_system_set
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "F_system_set"
+        Me.ShowInTaskbar = False
         Me.Text = "メニュー表示設定"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -7,7 +7,6 @@ Public Class F_system_set
     Private Sub F_system_set_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         Me.TopMost = True
-        Me.ShowInTaskbar = False
         ' The first-run notice opens this form before the menu has read its settings.
         ini_fread()
         CB_place.SelectedIndex = m_place - 1

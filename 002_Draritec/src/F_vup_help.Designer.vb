@@ -65,6 +65,7 @@ Partial Class F_vup_help
         Me.Controls.Add(Me.Label1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "F_vup_help"
+        Me.ShowInTaskbar = False
         Me.Text = "バージョンアップ実行の設定方法　ヘルプ"
         Me.ResumeLayout(False)
 

@@ -3,7 +3,6 @@ Public Class F_vup_help
     Private Sub F_vup_help_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         Me.TopMost = True
-        Me.ShowInTaskbar = False
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -52,7 +52,7 @@ Public Class EditSettingsTests
         Assert.False(ed.Visible)
         Assert.Equal("データ|メモ|r|c:\data||r1|1|", String.Join("|", Enumerable.Range(1, 8).Select(Function(i) g.DataGridView1.Item(i, 21).Value)))
         DataGrid1_act = False
-        g.Dispose()
+        g.Hide()
     End Sub
 
     <Fact>

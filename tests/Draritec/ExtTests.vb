@@ -16,6 +16,8 @@ Public Class ExtTests
         Windows.Put("C:\exact\server_pa.ini", sys)
         Directory.CreateDirectory(sys)
         Dialogs.Answer()
+        ' Notices then come as message boxes, which Dialogs answers (ini_fread sets it True).
+        emenucl_f = False
         Dim h = menu.Handle
     End Sub
 
@@ -37,8 +39,16 @@ Public Class ExtTests
         Windows.Put("c:\exact\menu\Tests.ini", "[Main]", "sysset_ini=True", "emenucl_f=False")
         File.WriteAllText("C:\Exact_st_sc.lnk", "")
         File.Copy(Path.Combine(Path.GetDirectoryName(Environ("COMSPEC")), "shell-open"), "C:\exact\Exact_st.exe")
-        Windows.Put(sys & "\Exact_ex.txt", "[EXM1001]", "pan_oth=False", "pan_all=False", "pan=PC01," & pc, "pat=echo hello",
-                    "one=True", "wai=True", "end=False", "res=True", "loc=False", "rem=False", "tim=False", "tim_t=", "dos=True")
+        ' Exact_exset writes the file on the desktop; the user moves it into the sys folder.
+        Dim desk = Windows.Desktop & "/Exact_ex.txt"
+        Directory.CreateDirectory(Windows.Desktop)
+        File.Delete(desk)
+        Exact_exset.ini_file.set_name = "EXM1001"
+        For Each kv In {"pan_oth=False", "pan_all=False", "pan=PC01," & pc, "pat=echo hello", "one=True", "wai=True", "end=False",
+                        "res=True", "loc=False", "rem=False", "tim=False", "tim_t=", "dos=True"}
+            Exact_exset.ini_file.puti_ex(kv.Split("="c)(0), kv.Split("="c)(1))
+        Next
+        File.Move(desk, sys & "\Exact_ex.txt")
         ' The Launcher's entry assembly is Tests.exe, so the program's own settings file is Tests.ini.
         Dim out = Launcher.Run("Draritec.exe", "c:\exact\menu", "OK")
         Assert.Contains("MSG: Exact Menuを再起動します！", out)
@@ -65,7 +75,7 @@ Public Class ExtTests
     Sub One_shot_skips_a_number_this_pc_has_carried_out()
         M_ini_file.puti_ex("EXM1001")
         M_ini_file.puti_ex("EXM1002")
-        Run("[EXM1001]", "pan_all=True", "one=True", "dos=True", "pat=echo once", "[EXM1002]", "pan_all=True", "dos=True", "pat=echo again")
+        Run("[EXM1001]", "pan_all=True", "one=True", "dos=True", "pat=echo once", "[EXM1002]", "pan_all=True", "dos=True", "pat=echo again", "wai=True")
         Assert.Equal("cmd.exe /c echo again", Host().Trim())
     End Sub
 

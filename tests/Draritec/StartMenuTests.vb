@@ -14,6 +14,8 @@ Public Class StartMenuTests
     Public Sub New()
         Windows.Reset()
         Dialogs.Answer()
+        ' Notices then come as message boxes, which Dialogs answers (ini_fread sets it True).
+        emenucl_f = False
         ' The server's menu set, as Exact_st copies it into c:\exact\menu.
         For Each f In {"bunrui", "Fbunrui"}
             Windows.Put("c:\exact\menu\" & f & ".csv", "分類")
@@ -44,7 +46,7 @@ Public Class StartMenuTests
     End Sub
 
     <Fact>
-    Sub D1_start_logs_this_pc_makes_the_local_set_and_opens_the_settings_once()
+    Sub D1_start_logs_this_pc_makes_the_local_set_and_gives_the_first_run_notice()
         Windows.Put("C:\exact\server_pa.ini", "\\srv\Exact\sys")
         Directory.CreateDirectory("\\srv\Exact\sys")
         File.WriteAllText("C:\Exact_st_sc.lnk", "")
@@ -65,8 +67,11 @@ Public Class StartMenuTests
         menu.VerHelpToolStripMenuItem.PerformClick()
         Dim v = Draritec.My.MyProject.Forms.F_Splash_FM
         Assert.Equal("True Ver. 1.0.0.0", v.Visible & " " & v.Label2.Text)
+        ' Left open without its closing timer: under Mono a form that set ShowInTaskbar in Load loops
+        ' on WM_PAINT once it is disposed.
         v.Timer1.Enabled = False
         v.Hide()
+        emenucl_f = False
     End Sub
 
     <Fact>
@@ -80,12 +85,12 @@ Public Class StartMenuTests
         Dim q = Draritec.My.MyProject.Forms.F_qm_edit
         Assert.Equal("True True 項目0", q.Visible & " " & qm_edit_pwok & " " & q.T_para0.Text)
         q.Close()
+        c_key_pub = False
     End Sub
 
     <Fact>
     Sub A_wrong_or_cancelled_password_is_refused()
         local_mode = False
-        emenucl_f = False
         qm_edit_pwok = False
         TypeIn("1234")
         Assert.False(Draritec.My.MyProject.Forms.F_qm_edit.qme_pwchk())
