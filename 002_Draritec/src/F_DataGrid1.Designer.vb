@@ -303,6 +303,7 @@ Partial Class F_DataGrid1
         Me.Controls.Add(Me.Label6)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.ShowInTaskbar = False
         Me.Name = "DataGrid1"
         Me.Text = "メニュー全体表示"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()

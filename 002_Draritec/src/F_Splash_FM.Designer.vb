@@ -112,6 +112,7 @@ Partial Class F_Splash_FM
         Me.Controls.Add(Me.Label1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_Splash_FM"
         Me.Opacity = 0
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

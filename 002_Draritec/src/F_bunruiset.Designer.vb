@@ -136,6 +136,7 @@ Partial Class F_bunruiset
         Me.Controls.Add(Me.TB_sel)
         Me.Controls.Add(Me.LB_bunrui)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_bunruiset"
         Me.Text = "分類名編集"
         Me.ResumeLayout(False)

@@ -116,6 +116,7 @@ Partial Class F_fmenu
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.CheckBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "Form_User"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Flexible Menu"

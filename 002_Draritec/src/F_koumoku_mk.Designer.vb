@@ -174,6 +174,7 @@ Partial Class F_koumoku_mk
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Button1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_koumoku_mk"
         Me.Text = "メニュー登録_ドラッグ&ドロップ"
         Me.GroupBox1.ResumeLayout(False)

@@ -105,6 +105,7 @@ Partial Class F_main_help
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_main_help"
         Me.Text = "メニューメイン　ヘルプ"
         Me.ResumeLayout(False)

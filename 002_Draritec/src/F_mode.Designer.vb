@@ -267,6 +267,7 @@ Partial Class F_mode
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.L_rmode_s)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_mode"
         Me.Text = "メニューモード選択"
         Me.ResumeLayout(False)

@@ -64,6 +64,7 @@ Partial Class F_standard_help
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.ShowInTaskbar = False
         Me.Name = "F_standard_help"
         Me.Text = "標準の設定方法　ヘルプ"
         Me.ResumeLayout(False)
