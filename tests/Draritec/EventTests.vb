@@ -96,6 +96,7 @@ Public Class EventTests
         Pump(Function() menu.Location.Y = 50000)
         Assert.Equal(50000, menu.Location.Y)
         menu.Timer1.Enabled = False
+        menu.Timer2.Enabled = False
     End Sub
 
     <Fact>
@@ -157,6 +158,9 @@ Public Class EventTests
             Next
         Next
         Assert.Equal(String.Join(" ", want), Logged())
+        ' 2-12 and 9-15 start explorer.exe, once each.
+        Pump(Function() Host().Split(vbLf).Length = 2, 2000)
+        Assert.Equal(2, Host().Split(vbLf).Length)
     End Sub
 
     <Fact>
@@ -191,18 +195,16 @@ Public Class EventTests
         menu.TSMF.PerformClick()
         Dim f = Draritec.My.MyProject.Forms.F_fmenu
         Assert.True(f.Visible)
-        Pump(Function() False, 300)
         Dim lb = CType(f.Controls("listbox2"), ListBox)
         lb.SelectedIndex = 12
         GetType(Control).GetMethod("OnClick", flags).Invoke(lb, {EventArgs.Empty})
         Assert.Equal("explorer.exe c:\data\f2_12", Host())
-        Assert.Equal("2,12", Logged())
-        ' Click-less: resting on the button opens it too.
+        Assert.Equal("2,12 False", Logged() & " " & f.Visible)
+        ' Click-less: resting on the button opens it again.
         clkl_f = True
         Over(menu.TSMF)
         Pump(Function() Not menu.Tm_clkl1.Enabled)
         Assert.True(Draritec.My.MyProject.Forms.F_fmenu.Visible)
         Draritec.My.MyProject.Forms.F_fmenu.Close()
-        Pump(Function() False, 300)
     End Sub
 End Class

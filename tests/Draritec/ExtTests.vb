@@ -36,7 +36,7 @@ Public Class ExtTests
 
     <Fact>
     Sub D11_a_file_made_by_Exactexset_is_carried_out_by_the_running_menu()
-        Windows.Put("c:\exact\menu\Tests.ini", "[Main]", "sysset_ini=True", "emenucl_f=False")
+        Windows.Put("c:\exact\menu\Draritec.ini", "[Main]", "sysset_ini=True", "emenucl_f=False")
         File.WriteAllText("C:\Exact_st_sc.lnk", "")
         File.Copy(Path.Combine(Path.GetDirectoryName(Environ("COMSPEC")), "shell-open"), "C:\exact\Exact_st.exe")
         ' Exact_exset writes the file on the desktop; the user moves it into the sys folder.
@@ -49,12 +49,11 @@ Public Class ExtTests
             Exact_exset.ini_file.puti_ex(kv.Split("="c)(0), kv.Split("="c)(1))
         Next
         File.Move(desk, sys & "\Exact_ex.txt")
-        ' The Launcher's entry assembly is Tests.exe, so the program's own settings file is Tests.ini.
         Dim out = Launcher.Run("Draritec.exe", "c:\exact\menu", "OK")
         Assert.Contains("MSG: Exact Menuを再起動します！", out)
         Assert.Equal("cmd.exe /c echo hello|Exact_st.exe", String.Join("|", File.ReadAllLines("C:\host.log")))
-        Assert.Contains("EXM1001=True", File.ReadAllText("C:\EXACT\Tests_ex.ini"))
-        Assert.Contains("EXM1001=True", File.ReadAllText(sys & "\Tests_ex_" & pc & ".ini"))
+        Assert.Contains("EXM1001=True", File.ReadAllText("C:\EXACT\Draritec_ex.ini"))
+        Assert.Contains("EXM1001=True", File.ReadAllText(sys & "\Draritec_ex_" & pc & ".ini"))
     End Sub
 
     <Fact>

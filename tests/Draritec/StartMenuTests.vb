@@ -58,8 +58,7 @@ Public Class StartMenuTests
         Assert.Contains("MSG: はじめに　Exactの設定メニューを開きます。", out)
         Assert.StartsWith(pc & ",Draritec.exe, Ver. 1.0.0.0,Menu Local Mode,,", File.ReadAllText("\\srv\Exact\sys\Draritec.csv"))
         Assert.True(File.Exists("c:\exact\menu\local\Fkoumoku9.csv"))
-        ' The Launcher's entry assembly is Tests.exe, so the program's own settings file is Tests.ini.
-        Assert.Contains("sysset_ini=True", File.ReadAllText("c:\exact\menu\Tests.ini"))
+        Assert.Contains("sysset_ini=True", File.ReadAllText("c:\exact\menu\Draritec.ini"))
     End Sub
 
     <Fact>

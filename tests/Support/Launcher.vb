@@ -7,10 +7,17 @@
 Public Module Launcher
     <STAThread()>
     Public Sub Main(args() As String)
+        ' The part runs in an application domain of its own, where it is the entry assembly, as when
+        ' it is started by itself (its settings files are named after it).
+        Dim part = AppDomain.CreateDomain(Path.GetFileName(args(0)), Nothing, AppDomain.CurrentDomain.SetupInformation)
+        part.SetData("answers", args.Skip(1).ToArray())
+        part.DoCallBack(AddressOf Watch)
+        part.ExecuteAssembly(args(0))
+    End Sub
+
+    Private Sub Watch()
         Dialogs.Echo = True
-        Dialogs.Answer(args.Skip(1).ToArray())
-        Dim entry = Reflection.Assembly.LoadFrom(args(0)).EntryPoint
-        entry.Invoke(Nothing, If(entry.GetParameters().Length = 0, Nothing, New Object() {New String() {}}))
+        Dialogs.Answer(CType(AppDomain.CurrentDomain.GetData("answers"), String()))
     End Sub
 
     Public Function Run(exe As String, folder As String, ParamArray answers() As String) As String

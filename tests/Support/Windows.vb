@@ -7,6 +7,8 @@ Public Module Windows
     Public ReadOnly Desktop As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 
     Public Sub Reset()
+        ' A host stand-in that the last test started may still be writing C:\host.log.
+        Threading.Thread.Sleep(300)
         For Each d In {"c", "unc"}
             Dim p = Path.Combine(Root, d)
             If Directory.Exists(p) Then Directory.Delete(p, True)
