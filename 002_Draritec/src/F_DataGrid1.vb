@@ -556,6 +556,7 @@ msgerr:
                 DataGridView1.Rows.RemoveAt(0) 'DataGridView1 行を削除する。
             Next
         End If
+        tbl.Rows.Clear() ' Mono's RemoveAt leaves the bound rows in tbl
 
         Exit Sub
 msgerr:

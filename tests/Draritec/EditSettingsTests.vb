@@ -56,6 +56,27 @@ Public Class EditSettingsTests
     End Sub
 
     <Fact>
+    Sub D9_after_a_switch_to_Flexible_the_editor_holds_200_rows_and_saving_keeps_the_items()
+        local_mode = True
+        M_sub.path_sel()
+        For j = 0 To 9
+            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
+            Windows.Put("c:\exact\menu\local\Fkoumoku" & j & ".csv", "項目名", "副" & j & ",")
+        Next
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+        DataGrid1_act = False
+        Dim g = Draritec.My.MyProject.Forms.F_DataGrid1
+        g.Show()
+        Pump(Function() DataGrid1_act)
+        g.B_fm.PerformClick()
+        Assert.Equal(200, g.DataGridView1.Rows.Count)
+        Dialogs.Answer("No", "Yes")
+        g.B_dgsave.PerformClick()
+        Assert.Equal("副0 副1 副2 副3 副4 副5 副6 副7 副8 副9", String.Join(" ", Enumerable.Range(0, 10).Select(Function(j) File.ReadAllLines("c:\exact\menu\local\Fkoumoku" & j & ".csv", Text.Encoding.Default)(1).Split(","c)(0))))
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+    End Sub
+
+    <Fact>
     Sub The_checks_want_a_name_and_a_link_that_is_there_and_for_p_the_update_fields()
         Windows.Put("c:\data\a.xls")
         Windows.Put("\\srv\soft\tool.exe")
