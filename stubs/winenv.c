@@ -36,7 +36,9 @@ static void *mono_base;             /* where the mono executable is loaded, when
 static int debug;                   /* WINENV_DEBUG set: print each mapping to stderr */
 static __thread char started[PATH_MAX]; /* what the Mono runtime is about to start (see access) */
 
-__attribute__((constructor)) static void init(void)
+static const char *map(const char *p, char *out);
+
+__attribute__((constructor)) static void init(int argc, char **argv, char **envp)
 {
     const char *r = getenv("WINROOT");
     Dl_info i;
@@ -59,6 +61,14 @@ __attribute__((constructor)) static void init(void)
             n += sprintf(rootnames + n, "%s/", e->d_name);
         closedir(d);
     }
+    /* The program that mono runs goes by its mapped path, so that its own folder is its application base. */
+    for (int k = 1; mono_base && k < argc; k++)
+        if (argv[k][0] != '-') {
+            char b[PATH_MAX];
+            if (map(argv[k], b) == b)
+                argv[k] = strdup(b);
+            break;
+        }
 }
 
 static int lower(int c) { return c >= 'A' && c <= 'Z' ? c + 32 : c; }
@@ -207,7 +217,46 @@ int chmod(const char *p, mode_t m) { char b[PATH_MAX]; return REAL(chmod)(map(p,
 int utime(const char *p, const struct utimbuf *t) { char b[PATH_MAX]; return REAL(utime)(map(p, b), t); }
 int utimes(const char *p, const struct timeval t[2]) { char b[PATH_MAX]; return REAL(utimes)(map(p, b), t); }
 int utimensat(int d, const char *p, const struct timespec t[2], int f) { char b[PATH_MAX]; return REAL(utimensat)(d, map(p, b), t, f); }
-ssize_t readlink(const char *p, char *buf, size_t n) { char b[PATH_MAX]; return REAL(readlink)(map(p, b), buf, n); }
+
+/* Windows names a process after its program: the /proc/<pid>/exe of another process that runs under mono
+   (from which Mono takes a process's name) is the program that mono runs, its first argument that is
+   not an option, rather than mono itself. */
+ssize_t readlink(const char *p, char *buf, size_t n)
+{
+    char b[PATH_MAX], name[64], args[PATH_MAX] = "", *a = args, *slash;
+    ssize_t r = REAL(readlink)(map(p, b), buf, n), len = 0;
+    int pid = 0;
+    FILE *f;
+
+    if (r <= 0 || sscanf(p, "/proc/%d/", &pid) != 1 || pid == getpid() ||
+        (snprintf(name, sizeof name, "/proc/%d/exe", pid), strcmp(p, name)))
+        return r;
+    slash = memrchr(buf, '/', r);
+    if (!slash || r - (slash + 1 - buf) < 4 || strncmp(slash + 1, "mono", 4))
+        return r;
+    snprintf(name, sizeof name, "/proc/%d/cmdline", pid);
+    if ((f = REAL(fopen)(name, "rb"))) {
+        len = fread(args, 1, sizeof args - 1, f);
+        fclose(f);
+    }
+    for (a += strlen(a) + 1; a < args + len && *a == '-'; a += strlen(a) + 1)
+        ;
+    if (a >= args + len)
+        return r;
+    if (*(a = (char *)map(a, b)) != '/') {         /* a path relative to that process's folder */
+        ssize_t c;
+        if (a != b)
+            strcpy(b, a);
+        snprintf(name, sizeof name, "/proc/%d/cwd", pid);
+        if ((c = REAL(readlink)(name, args, sizeof args - 1)) <= 0)
+            return r;
+        snprintf(args + c, sizeof args - c, "/%s", b);
+        a = args;
+    }
+    r = strlen(a) < n ? strlen(a) : n;
+    memcpy(buf, a, r);
+    return r;
+}
 char *realpath(const char *p, char *r) { char b[PATH_MAX]; return REAL(realpath)(map(p, b), r); }
 int link(const char *p, const char *q) { char b[PATH_MAX], c[PATH_MAX]; return REAL(link)(map(p, b), map(q, c)); }
 int symlink(const char *p, const char *q) { char b[PATH_MAX], c[PATH_MAX]; return REAL(symlink)(map(p, b), map(q, c)); }

@@ -149,6 +149,21 @@ Public Class EventTests
     End Sub
 
     <Fact>
+    Sub D3_in_remote_mode_an_item_on_this_pc_launches_and_one_on_an_unknown_server_says_so()
+        Dim pc = Environ("COMPUTERNAME")
+        Windows.Put("\\" & pc & "\Exact\tools\a.xls")
+        Windows.Put("c:\exact\menu\koumoku3.csv", "項目名,メモ,Reserved,実行ファイルパス", "here,,,\\" & pc & "\Exact\tools\a.xls", "away,,,\\nosrv\Exact\tools\a.xls")
+        local_mode = False
+        M_sub.path_sel()
+        M_sub.menu_main()
+        menu.dmenu_cheange()
+        Item(3, 0).PerformClick()
+        Assert.StartsWith("excel.exe", Host())
+        Item(3, 1).PerformClick()
+        Assert.Equal("\\nosrv\Exact\tools\a.xls　のExcelファイルが見つかりません。Case1", Dialogs.Seen.Last())
+    End Sub
+
+    <Fact>
     Sub Each_item_click_reaches_link_exe_once_with_its_own_category_and_row()
         Dim want As New List(Of String)
         For j = 0 To 9

@@ -36,6 +36,39 @@ Public Class StartTests
         Assert.Contains("Draritec.exe", File.ReadAllText("C:\host.log"))
     End Sub
 
+    ''' <summary>The Exact Menus that run now, once their number has settled (up to 10 s).</summary>
+    Private Function Menus(count As Integer) As Process()
+        Dim t = Stopwatch.StartNew()
+        While Process.GetProcessesByName("Draritec").Length <> count And t.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(100)
+        End While
+        Return Process.GetProcessesByName("Draritec")
+    End Function
+
+    <Fact>
+    Public Sub S1_a_running_menu_is_ended_and_the_one_copied_from_the_server_comes_up()
+        Server("\\srv\Exact\menu")
+        Windows.Put("C:\exact\server_p.ini", "\\srv\Exact\menu")
+        Windows.Put("C:\exact\Exact_st.ini", "[Main]", "sv_mes=True")
+        Windows.Put("C:\Exact_st_sc.lnk")
+        Dim bin = AppDomain.CurrentDomain.BaseDirectory
+        For Each f In Directory.GetFiles(bin, "*.dll").Concat({Path.Combine(bin, "Draritec.exe"), Path.Combine(bin, "Exact_st.exe")})
+            File.Copy(f, "\\srv\Exact\menu\" & Path.GetFileName(f), True)
+            File.Copy(f, "C:\exact\" & Path.GetFileName(f), True)
+        Next
+        Try
+            Process.Start("C:\exact\Exact_st.exe").WaitForExit(60000)
+            Dim first = Menus(1).Single()
+            Process.Start("C:\exact\Exact_st.exe").WaitForExit(60000)
+            Threading.Thread.Sleep(3000)
+            Assert.NotEqual(first.Id, Menus(1).Single().Id)
+        Finally
+            For Each p In Process.GetProcessesByName("Draritec")
+                p.Kill()
+            Next
+        End Try
+    End Sub
+
     <Theory>
     <InlineData(Nothing)>
     <InlineData("\\srv\Exact\none")>
