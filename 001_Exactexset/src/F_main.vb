@@ -169,12 +169,13 @@ L0:
                     x = L_nom_hed.Text & x
                     ' The candidate is checked against LB_nom, which holds both history files as
                     ' last loaded. A duplicate sets dable_f so that B_ex_Click does not append it
-                    ' again.
+                    ' again, and clears L_nom so that it cannot be saved.
                     If kanri_no_chk(x) = True Then
                         dable_f = False
                         L_nom.Text = x
                     Else
                         dable_f = True
+                        L_nom.Text = ""
                         MsgBox("既にこの管理No.は履歴に存在します。設定出来ません。")
                     End If
                 Else
@@ -299,14 +300,14 @@ L0:
         Else
             CB_one.Enabled = True
             CB_tim.Enabled = True
-            TB_tim_t.Enabled = True
-            B_tim_t.Enabled = True
+            TB_tim_t.Enabled = CB_tim.Checked
+            B_tim_t.Enabled = CB_tim.Checked
             CB_wai.Enabled = True
             CB_end.Enabled = True
             CB_res.Enabled = True
             L_one.Enabled = True
             L_tim.Enabled = True
-            L_tim_t.Enabled = True
+            L_tim_t.Enabled = CB_tim.Checked
             L_wai.Enabled = True
             L_end.Enabled = True
             L_res.Enabled = True
@@ -318,8 +319,7 @@ L0:
             L_dos.Enabled = True
         End If
 
-        ' When CB_res is unchecked, this block re-enables CB_one and TB_pat even if the
-        ' CB_loc/CB_rem block above disabled them.
+        ' When CB_res is unchecked, CB_one and TB_pat stay disabled while CB_loc or CB_rem is checked.
         If CB_res.Checked Then
             CB_one.Enabled = False
             L_one.Enabled = False
@@ -331,15 +331,15 @@ L0:
             B_pat.Enabled = False
             L_pat.Enabled = False
         Else
-            CB_one.Enabled = True
-            L_one.Enabled = True
+            CB_one.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
+            L_one.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
             CB_loc.Enabled = True
             L_loc.Enabled = True
             CB_rem.Enabled = True
             L_rem.Enabled = True
-            TB_pat.Enabled = True
-            B_pat.Enabled = True
-            L_pat.Enabled = True
+            TB_pat.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
+            B_pat.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
+            L_pat.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
         End If
 
         If CB_dos.Checked Then
@@ -347,7 +347,7 @@ L0:
             CB_loc.Enabled = False
             CB_rem.Enabled = False
         Else
-            CB_res.Enabled = True
+            CB_res.Enabled = Not (CB_loc.Checked Or CB_rem.Checked)
             CB_loc.Enabled = True
             CB_rem.Enabled = True
         End If
@@ -608,6 +608,7 @@ L0:
             paso_n(a) = paso(0)
             a = a + 1
         End While
+        sr.Close()
 
         paso_l = array_uniqe(paso_n)
         For Each k As Object In paso_l
@@ -1097,6 +1098,7 @@ L0:
         max_kan = max_kan - 1
         sr1.Close()
         Dim sr As New System.IO.StreamReader(rireki_ex, System.Text.Encoding.GetEncoding("shift_jis"))
+        sr.Close()
         ' This is sized by the total line count, including the skipped lines. Unused tail slots
         ' stay Nothing and collapse into a single Nothing entry in array_uniqe.
         ReDim kanri_noex(max_kan)

@@ -87,7 +87,7 @@ Public Class ExsetTests
             got.Add(f.L_nom.Text & "|" & Dialogs.Seen.Single())
         Next
         Assert.Equal({"|1000 以上で入力して下さい。", "|9999　以下で入力して下さい。", "|数字を入力して下さい。",
-                      "EXM1234|既にこの管理No.は履歴に存在します。設定出来ません。"}, got)
+                      "|既にこの管理No.は履歴に存在します。設定出来ません。"}, got)
     End Sub
 
     <Fact>
@@ -163,7 +163,7 @@ Public Class ExsetTests
         Assert.Equal("000111111111", state())
         f.CB_pan_all.Checked = False
         f.CB_loc.Checked = True
-        Assert.Equal("111000011110", state())
+        Assert.Equal("111000000010", state())
         f.CB_loc.Checked = False
         f.CB_res.Checked = True
         Assert.Equal("111111100111", state())
