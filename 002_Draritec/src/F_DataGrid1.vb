@@ -279,7 +279,7 @@ msgerr:
         Next
         Exit Sub
 msgerr:
-        On Error Resume Next
+        Throw Err.GetException()
     End Sub
 
     Sub csv_read_SUB(ByVal H As Integer, ByVal PATH_D As String)
@@ -300,7 +300,7 @@ msgerr:
             ar = line.Split(","c)
             ' Fields are split on every comma, so a comma inside a value starts a new field. The
             ' array holds rows 0-20 and fields 0-20. A longer file or line raises an error, and
-            ' the handler closes the file with the rest unread.
+            ' the handler closes the file and passes the error on, so csv_read_main reports it.
             For i As Integer = 0 To UBound(ar)
                 arrCsvData(H, R, i) = ar(i)
             Next i
@@ -311,8 +311,8 @@ msgerr:
         Exit Sub
 
 msgerr:
-        On Error Resume Next
-        reader.Close()
+        If reader IsNot Nothing Then reader.Close()
+        Throw Err.GetException()
     End Sub
 
     '*************************************************
@@ -405,6 +405,7 @@ msgerr:
         ' dgall_save writes all 200 rows to tmp.csv with no header, then dgone_save writes the ten
         ' item files. Both go to F_main().
         dgone_save()
+        dg_edit = False
         Emsg_t = F_main() & " へ保存しました。"
         Exact_mbs = Not emenucl_f
         Eb_num = 1
@@ -412,6 +413,10 @@ msgerr:
         Exit Sub
 msgerr:
         On Error Resume Next
+        Emsg_t = F_main() & " へ保存出来ませんでした。"
+        Exact_mbs = Not emenucl_f
+        Eb_num = 1
+        Exact_msgbox()
     End Sub
 
     'ファイル書き込み part
@@ -446,8 +451,8 @@ msgerr:
         fs1.Close()
         Exit Sub
 msgerr:
-        On Error Resume Next
-        fs1.Close()
+        If fs1 IsNot Nothing Then fs1.Close()
+        Throw Err.GetException()
     End Sub
 
 
@@ -468,7 +473,7 @@ msgerr:
         Next
         Exit Sub
 msgerr:
-        On Error Resume Next
+        Throw Err.GetException()
     End Sub
 
     Sub dgone_fout(ByVal PATH_D As String, ByVal H As Integer)
@@ -514,7 +519,8 @@ msgerr:
         fs1.Close()
         Exit Sub
 msgerr:
-        On Error Resume Next
+        If fs1 IsNot Nothing Then fs1.Close()
+        Throw Err.GetException()
     End Sub
 
     Sub dg_column_nset()
@@ -735,7 +741,6 @@ msgerr:
     Private Sub B_dgsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dgsave.Click
         On Error GoTo msgerr
         dg_save()
-        dg_edit = False
         Exit Sub
 msgerr:
         On Error Resume Next

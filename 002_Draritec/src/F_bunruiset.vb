@@ -143,6 +143,10 @@ L0:
         Exit Sub
 L0:
         On Error Resume Next
+        Emsg_t = "保存出来ませんでした。"
+        Exact_mbs = Not emenucl_f
+        Eb_num = 1
+        Exact_msgbox()
 
     End Sub
 

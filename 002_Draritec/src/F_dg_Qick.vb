@@ -236,6 +236,7 @@ L0:
 
         Catch
             CB7_vupm.Checked = False
+            If RB_from.Checked Then d_tmp(7) = ""
         End Try
 
         Try

@@ -250,7 +250,7 @@ L_ERR:
 
     Private Sub dim_listboxs_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
         On Error Resume Next
-        e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged

@@ -348,7 +348,7 @@ ERR:
                 End If
             End If
 
-        Else
+        ElseIf m_place_check = False Then
             MOUSE_TO = False
         End If
 

@@ -108,12 +108,11 @@ L0:
                 On Error GoTo l1
                 If Server_ip_chk(paso_nget(v3)) = True Then
                     If System.IO.File.Exists(v3) Then
-                        ' Errors from excel_open are swallowed and the routine leaves without a
-                        ' message.
+                        ' An error from excel_open shows the er1 message.
                         On Error Resume Next
                         Err.Clear()
                         excel_open(v3)
-                        If Err.Number <> 0 Then Exit Sub
+                        If Err.Number <> 0 Then GoTo l1
                     Else
                         MsgBox(v3 & "　のExcelファイルが見つかりません。Case1")
                     End If
@@ -302,9 +301,8 @@ u0:
                 i = j
             End If
         Next i
-        ' For a one-character search the result is the plain count, e.g. "," in "a,b,c" gives 2.
-        ' Longer search strings add Len(strSrch) - 1, so "aa" in "aaa" returns 3.
-        getInstrCount = cnt + (Len(strSrch) - 1)
+        ' The result is the plain count, e.g. "," in "a,b,c" gives 2.
+        getInstrCount = cnt
         Exit Function
 i0:
         On Error Resume Next

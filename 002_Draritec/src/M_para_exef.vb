@@ -88,10 +88,10 @@ Module M_para_exef
 
             Else
 
-                If System.IO.File.Exists(copatht(bun_n, kou_n, 7) & "\" & copatht(bun_n, kou_n, 9)) = False Then
+                If System.IO.File.Exists(copatht(bun_n, kou_n, 8) & "\" & copatht(bun_n, kou_n, 9)) = False Then
 
-                    ' Reached when the server answers but has no file. The local copy is not
-                    ' considered here.
+                    ' Reached when the server answers but has no file, and there is no local copy
+                    ' either.
                     Emsg_t = "実行出来ません。" & vbCrLf & vbCrLf _
                         & "★プログラムをインストールする必要があります。" & vbCrLf & vbCrLf _
                         & "サーバー、ローカル共にファイルが見つかりません。"
@@ -132,7 +132,8 @@ Module M_para_exef
         End If
 ex1:
 
-        ' From here on errors are ignored, so a failed copy still goes on to start the local file.
+        ' From here on errors are ignored, except that a failed copy of the main file ends with a
+        ' message and starts nothing.
         On Error Resume Next
 
         If Microsoft.VisualBasic.LCase(copatht(bun_n, kou_n, 10)) = "folder" Then
@@ -149,6 +150,14 @@ ex1:
             ' The main file is copied, then the three extra files. An empty or missing extra name
             ' makes its copy fail, and that copy is skipped.
             Call FileCopy(copatht(bun_n, kou_n, 7) & "\" & copatht(bun_n, kou_n, 9), copatht(bun_n, kou_n, 8) & "\" & copatht(bun_n, kou_n, 9))
+            If Err.Number <> 0 Then
+                Emsg_t = "実行出来ません。" & vbCrLf & vbCrLf _
+                    & "ファイル " & copatht(bun_n, kou_n, 8) & "\" & copatht(bun_n, kou_n, 9) & " をバージョンアップ出来ませんでした。"
+                Exact_mbs = Not emenucl_f
+                Eb_num = 1
+                Call Exact_msgbox()
+                Exit Sub
+            End If
 
             Call FileCopy(copatht(bun_n, kou_n, 7) & "\" & copatht(bun_n, kou_n, 10), copatht(bun_n, kou_n, 8) & "\" & copatht(bun_n, kou_n, 10))
 
@@ -199,7 +208,7 @@ ex2:
             excel_open(excel_exetf)
 
             If Err.Number <> 0 Then
-
+                GoTo skiperor
             End If
 
         Else
@@ -211,6 +220,7 @@ ex2:
         Exit Sub
 skiperor:
         On Error Resume Next
+        MsgBox("para_EXE Error!")
 
     End Sub
 

@@ -82,7 +82,7 @@ STUPERR:
 
         ' プラットフォームの取得
         Select Case osVer.Platform
-            Case PlatformID.MacOSX
+            Case PlatformID.Win32NT
                 Select Case osVer.Version.Minor
                     Case 0
                         os_chkf = True

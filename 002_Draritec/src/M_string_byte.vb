@@ -45,6 +45,7 @@ Module M_string_byte
         System.Array.Copy(bt.GetBytes(strMoji), 0, b, 0, intByte)
         s = bt.GetString(b)
         slen = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(s)
+        blen = intByte
 
         ' A trailing NUL character in the decoded result is removed.
         If Asc(Microsoft.VisualBasic.Right(s, 1)) = 0 Then

@@ -444,7 +444,7 @@ E_LP:
     End Function
     Public Function csv_k_mes(ByVal path As String, ByVal chk_m As Integer)
         On Error GoTo E_LP
-        If csv_k(path, 1) = True Then csv_k_mes = True : Exit Function
+        If csv_k(path, chk_m) = True Then csv_k_mes = True : Exit Function
         If chk_m = 1 Then
             Emsg_t = "このフォルダには、koumoku0.csv～koumoku9.csvのファイルが全て、または一部存在しません。"
             Exact_mbs = Not emenucl_f
@@ -626,7 +626,6 @@ E_LP:
         Call Exact_msgbox()
     End Sub
     Public Sub csv_read_b()
-        On Error Resume Next
         csv_read_bx(F_DataGrid1.L_spath.Text & "\bunrui.csv", 0)
         csv_read_bx(F_DataGrid1.L_spath.Text & "\Fbunrui.csv", 1)
     End Sub
@@ -675,7 +674,8 @@ E_LP:
 
         Exit Sub
 E_LP:
-        On Error Resume Next
+        If objReader IsNot Nothing Then objReader.Close()
+        Throw Err.GetException()
 
     End Sub
     Public Function F_main()
@@ -702,8 +702,8 @@ E_LP:
         myStream.Close()
         Exit Sub
 E_LP:
-        On Error Resume Next
-        myStream.Close()
+        If myStream IsNot Nothing Then myStream.Close()
+        Throw Err.GetException()
 
     End Sub
     Public Function backup_ex()

@@ -77,6 +77,56 @@ Public Class EditSettingsTests
     End Sub
 
     <Fact>
+    Sub D9_a_cancelled_save_keeps_the_edits_marked_and_a_failed_one_says_so()
+        local_mode = True
+        M_sub.path_sel()
+        For j = 0 To 9
+            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
+        Next
+        Windows.Put("c:\exact\menu\local\bunrui.csv", "分類")
+        Windows.Put("c:\exact\menu\local\Fbunrui.csv", "分類")
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+        DataGrid1_act = False
+        Dim g = Draritec.My.MyProject.Forms.F_DataGrid1
+        g.Show()
+        Pump(Function() DataGrid1_act)
+        g.DataGridView1.CurrentCell = g.DataGridView1.Item(1, 21)
+        g.DataGrid_click()
+        Dialogs.Answer("OK", "Cancel", "Cancel")
+        g.B_dgsave.PerformClick()
+        Assert.True(g.dg_edit)
+        For Each f In {"koumoku3.csv", "bunrui.csv"}
+            File.Delete("c:\exact\menu\local\" & f)
+            Directory.CreateDirectory("c:\exact\menu\local\" & f)
+        Next
+        Dialogs.Answer("OK", "Cancel")
+        g.B_dgsave.PerformClick()
+        Assert.EndsWith(" へ保存出来ませんでした。", Dialogs.Seen.Last().Trim())
+        Assert.True(g.dg_edit)
+        g.B_bunrui.PerformClick()
+        Draritec.My.MyProject.Forms.F_bunruiset.B_save.PerformClick()
+        Assert.Equal("保存出来ませんでした。", Dialogs.Seen.Last().Trim())
+        Draritec.My.MyProject.Forms.F_bunruiset.Close()
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+    End Sub
+
+    <Fact>
+    Sub D9_the_editor_says_when_an_item_or_category_file_cannot_be_read()
+        local_mode = True
+        M_sub.path_sel()
+        For j = 0 To 8
+            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
+        Next
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+        DataGrid1_act = False
+        Draritec.My.MyProject.Forms.F_DataGrid1.Show()
+        Pump(Function() DataGrid1_act)
+        Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("分類csvデータ読込エラー！"))
+        Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("項目csvデータ読込エラー！"))
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+    End Sub
+
+    <Fact>
     Sub The_checks_want_a_name_and_a_link_that_is_there_and_for_p_the_update_fields()
         Windows.Put("c:\data\a.xls")
         Windows.Put("\\srv\soft\tool.exe")

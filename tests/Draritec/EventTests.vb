@@ -92,6 +92,12 @@ Public Class EventTests
         Cursor.Position = New Drawing.Point(1, 1)
         Pump(Function() menu.Location.Y = 0)
         Assert.Equal(New Drawing.Point(30, 0), menu.Location)
+        ' It pops up once while the pointer stays in the corner: moved meanwhile, it stays put.
+        menu_ahide = False
+        menu.Location = New Drawing.Point(30, 200)
+        Pump(Function() False, 400)
+        Assert.Equal(200, menu.Location.Y)
+        menu_ahide = True
         Cursor.Position = New Drawing.Point(600, 600)
         Pump(Function() menu.Location.Y = 50000)
         Assert.Equal(50000, menu.Location.Y)
@@ -161,6 +167,25 @@ Public Class EventTests
         Assert.StartsWith("excel.exe", Host())
         Item(3, 1).PerformClick()
         Assert.Equal("\\nosrv\Exact\tools\a.xls　のExcelファイルが見つかりません。Case1", Dialogs.Seen.Last())
+    End Sub
+
+    <Fact>
+    Sub D3_a_p_item_runs_the_local_copy_when_the_server_lacks_the_file_and_says_when_the_update_copy_fails()
+        Dim pc = Environ("COMPUTERNAME")
+        Directory.CreateDirectory("\\" & pc & "\Exact\tools")
+        Windows.Put("\\" & pc & "\Exact\new\run.txt")
+        Windows.Put("c:\tools\run.txt")
+        Directory.CreateDirectory("c:\busy\run.txt")
+        Windows.Put("c:\exact\menu\local\koumoku3.csv", "項目名,メモ,Reserved,実行ファイルパス",
+                    "here,,,p,,,1,\\" & pc & "\Exact\tools,c:\tools,run.txt", "busy,,,p,,,1,\\" & pc & "\Exact\new,c:\busy,run.txt")
+        M_sub.menu_main()
+        menu.dmenu_cheange()
+        Item(3, 0).PerformClick()
+        Assert.Equal("shell-open c:\tools\run.txt", Host(), ignoreCase:=True)
+        File.Delete("C:\host.log")
+        Item(3, 1).PerformClick()
+        Assert.Equal("実行出来ません。  ファイル c:\busy\run.txt をバージョンアップ出来ませんでした。", Dialogs.Seen.Last().Replace(vbCrLf, " ").Trim())
+        Assert.False(File.Exists("C:\host.log"))
     End Sub
 
     <Fact>

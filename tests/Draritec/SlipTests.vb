@@ -86,6 +86,19 @@ Public Class SlipTests
         Next
     End Sub
 
+    ''' <summary>The string and file-check helpers of the menu, called directly.</summary>
+    <Fact>
+    Sub CountCutAndFileCheckGiveThePlainResult()
+        Assert.Equal("0 2", M_exe.getInstrCount("abc", "xy") & " " & M_exe.getInstrCount("aaa", "aa"))
+        Assert.Equal("A", M_string_byte.CutByte("A", 8))
+        For j = 0 To 9
+            Windows.Put("c:\main\koumoku" & j & ".csv", "項目名")
+        Next
+        Dialogs.Answer()
+        Assert.False(CBool(M_sub.csv_k_mes("c:\main", 2)))
+        Assert.StartsWith("このフォルダには、Fkoumoku0.csv", Dialogs.Seen.Single())
+    End Sub
+
     <Fact>
     Sub FlexibleCategoriesOfTheLocalSetAreReadInRemoteMode()
         Windows.Put("c:\exact\menu\local\Fbunrui.csv", "ローカル分類")
