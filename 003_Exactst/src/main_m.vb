@@ -61,9 +61,8 @@ Retry:
 
             Dim seekString = "Draritec"
 
-            ' Case-sensitive substring match, so any process name containing Draritec starts a
-            ' kill round.
-            If namax.IndexOf(seekString) <= -1 Then
+            ' Only a process named exactly Draritec starts a kill round.
+            If namax <> seekString Then
                 Continue For
             End If
 
@@ -196,15 +195,12 @@ Retry:
 
 catchOthers:
         'エラーが発生したら、エラーの内容を表示する
+        MsgBox("Exactメニュースタートエラーしました。err no." & err_no)
+        ' Step 10 is the copy: after its message the start goes on with the menu already in
+        ' c:\exact\menu. Resuming before On Error Resume Next keeps catchOthers for the later steps.
+        If err_no = "10" Then Resume Next
         On Error Resume Next
         Debug.Print("Error! main")
-
-        ' Step 10 covers the copy; errors there end main with no message and without starting the
-        ' menu.
-        If err_no <> "10" Then
-
-            MsgBox("Exactメニュースタートエラーしました。err no." & err_no)
-        End If
 
     End Sub
 

@@ -36,6 +36,30 @@ Public Class StartTests
         Assert.Contains("Draritec.exe", File.ReadAllText("C:\host.log"))
     End Sub
 
+    <Fact>
+    Public Sub S1_a_process_only_named_like_the_menu_is_left_running_and_the_menu_starts()
+        Server("\\srv\Exact\menu")
+        Windows.Put("C:\exact\server_p.ini", "\\srv\Exact\menu")
+        Dim agent = Path.Combine(Path.GetTempPath(), "DraritecAgent")
+        File.Copy("/bin/sleep", agent, True)
+        Using p = Process.Start(agent, "60")
+            Launcher.Run("Exact_st.exe", "C:\exact", "OK")
+            Assert.False(p.HasExited)
+            p.Kill()
+        End Using
+        Assert.Contains("Draritec.exe", File.ReadAllText("C:\host.log"))
+    End Sub
+
+    <Fact>
+    Public Sub S1_a_failed_copy_of_the_server_menu_says_so_and_starts_the_menu_already_here()
+        Server("\\srv\Exact\menu")
+        Windows.Put("C:\exact\server_p.ini", "\\srv\Exact\menu")
+        ' A file where the server has a folder: the copy fails after Draritec.exe.
+        Windows.Put("c:\exact\menu\ICON")
+        Assert.Contains("err no.10", Launcher.Run("Exact_st.exe", "C:\exact", "OK"))
+        Assert.Contains("Draritec.exe", File.ReadAllText("C:\host.log"))
+    End Sub
+
     ''' <summary>The Exact Menus that run now, once their number has settled (up to 10 s).</summary>
     Private Function Menus(count As Integer) As Process()
         Dim t = Stopwatch.StartNew()
