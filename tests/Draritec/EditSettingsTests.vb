@@ -2,8 +2,8 @@ Imports Draritec
 Imports Draritec.M_main
 
 ''' <summary>
-''' D9's per-item editor F_menu_edit, opened from the menu editor F_DataGrid1 on the clicked row,
-''' and D8's settings window F_system_set, whose saved keys the menu reads back.
+''' D9's menu editor F_DataGrid1 (reading, saving) and its per-item editor F_menu_edit, opened on
+''' the clicked row, and D8's settings window F_system_set, whose saved keys the menu reads back.
 ''' </summary>
 Public Class EditSettingsTests
     Private ReadOnly menu As F_main_menu = Draritec.My.MyProject.Forms.F_main_menu
@@ -21,6 +21,16 @@ Public Class EditSettingsTests
             Threading.Thread.Sleep(20)
         End While
     End Sub
+
+    ''' <summary>Opens the menu editor afresh, as a new window reads its files.</summary>
+    Private Function Editor() As F_DataGrid1
+        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
+        DataGrid1_act = False
+        Dim g = Draritec.My.MyProject.Forms.F_DataGrid1
+        g.Show()
+        Pump(Function() DataGrid1_act)
+        Return g
+    End Function
 
     <Fact>
     Sub D9_the_item_editor_edits_the_clicked_row_checks_it_test_runs_it_and_writes_it_back()
@@ -63,11 +73,7 @@ Public Class EditSettingsTests
             Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
             Windows.Put("c:\exact\menu\local\Fkoumoku" & j & ".csv", "項目名", "副" & j & ",")
         Next
-        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
-        DataGrid1_act = False
-        Dim g = Draritec.My.MyProject.Forms.F_DataGrid1
-        g.Show()
-        Pump(Function() DataGrid1_act)
+        Dim g = Editor()
         g.B_fm.PerformClick()
         Assert.Equal(200, g.DataGridView1.Rows.Count)
         Dialogs.Answer("No", "Yes")
@@ -85,11 +91,7 @@ Public Class EditSettingsTests
         Next
         Windows.Put("c:\exact\menu\local\bunrui.csv", "分類")
         Windows.Put("c:\exact\menu\local\Fbunrui.csv", "分類")
-        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
-        DataGrid1_act = False
-        Dim g = Draritec.My.MyProject.Forms.F_DataGrid1
-        g.Show()
-        Pump(Function() DataGrid1_act)
+        Dim g = Editor()
         g.DataGridView1.CurrentCell = g.DataGridView1.Item(1, 21)
         g.DataGrid_click()
         Dialogs.Answer("OK", "Cancel", "Cancel")
@@ -117,10 +119,7 @@ Public Class EditSettingsTests
         For j = 0 To 8
             Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
         Next
-        Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
-        DataGrid1_act = False
-        Draritec.My.MyProject.Forms.F_DataGrid1.Show()
-        Pump(Function() DataGrid1_act)
+        Editor()
         Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("分類csvデータ読込エラー！"))
         Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("項目csvデータ読込エラー！"))
         Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
