@@ -12,9 +12,10 @@ Module access_data
         Try
             ' True opens in append mode, so each run adds a row instead of replacing the file.
             sw = New System.IO.StreamWriter(server_pathv + "\Exact_Setup.csv", True, System.Text.Encoding.Default)
-            sw.WriteLine(Environ("ComputerName") + ",Setup_Exact.exe, Ver. " + My.Application.Info.Version.ToString() + "," + Now + "," + status_n)
-            sw.Flush()
-            sw.Close()
+            Using sw
+                sw.WriteLine(Environ("ComputerName") + ",Setup_Exact.exe, Ver. " + My.Application.Info.Version.ToString() + "," + Now + "," + status_n)
+                sw.Flush()
+            End Using
         Catch ex As Exception
             Console.WriteLine("access_data_write" + "　err!")
             Console.WriteLine(ex.Message)
