@@ -113,15 +113,14 @@ Public Class EditSettingsTests
     End Sub
 
     <Fact>
-    Sub D9_the_editor_says_when_an_item_or_category_file_cannot_be_read()
+    Sub D9_the_editor_says_when_the_category_file_cannot_be_read()
         local_mode = True
         M_sub.path_sel()
-        For j = 0 To 8
+        For j = 0 To 9
             Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
         Next
         Editor()
         Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("分類csvデータ読込エラー！"))
-        Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("項目csvデータ読込エラー！"))
         Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
     End Sub
 

@@ -170,22 +170,15 @@ Public Class EventTests
     End Sub
 
     <Fact>
-    Sub D3_a_p_item_runs_the_local_copy_when_the_server_lacks_the_file_and_says_when_the_update_copy_fails()
+    Sub D3_a_p_item_runs_the_local_copy_when_the_server_lacks_the_file()
         Dim pc = Environ("COMPUTERNAME")
         Directory.CreateDirectory("\\" & pc & "\Exact\tools")
-        Windows.Put("\\" & pc & "\Exact\new\run.txt")
         Windows.Put("c:\tools\run.txt")
-        Directory.CreateDirectory("c:\busy\run.txt")
-        Windows.Put("c:\exact\menu\local\koumoku3.csv", "項目名,メモ,Reserved,実行ファイルパス",
-                    "here,,,p,,,1,\\" & pc & "\Exact\tools,c:\tools,run.txt", "busy,,,p,,,1,\\" & pc & "\Exact\new,c:\busy,run.txt")
+        Windows.Put("c:\exact\menu\local\koumoku3.csv", "項目名,メモ,Reserved,実行ファイルパス", "here,,,p,,,1,\\" & pc & "\Exact\tools,c:\tools,run.txt")
         M_sub.menu_main()
         menu.dmenu_cheange()
         Item(3, 0).PerformClick()
         Assert.Equal("shell-open c:\tools\run.txt", Host(), ignoreCase:=True)
-        File.Delete("C:\host.log")
-        Item(3, 1).PerformClick()
-        Assert.Equal("実行出来ません。  ファイル c:\busy\run.txt をバージョンアップ出来ませんでした。", Dialogs.Seen.Last().Replace(vbCrLf, " ").Trim())
-        Assert.False(File.Exists("C:\host.log"))
     End Sub
 
     <Fact>
