@@ -22,6 +22,15 @@ Public Class EditSettingsTests
         End While
     End Sub
 
+    ''' <summary>Local mode, whose menu folder c:\exact\menu\local holds item "主j" in each koumokuj.csv.</summary>
+    Private Sub LocalMenu()
+        local_mode = True
+        M_sub.path_sel()
+        For j = 0 To 9
+            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
+        Next
+    End Sub
+
     ''' <summary>Opens the menu editor afresh, as a new window reads its files.</summary>
     Private Function Editor() As F_DataGrid1
         Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
@@ -67,10 +76,8 @@ Public Class EditSettingsTests
 
     <Fact>
     Sub D9_after_a_switch_to_Flexible_the_editor_holds_200_rows_and_saving_keeps_the_items()
-        local_mode = True
-        M_sub.path_sel()
+        LocalMenu()
         For j = 0 To 9
-            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
             Windows.Put("c:\exact\menu\local\Fkoumoku" & j & ".csv", "項目名", "副" & j & ",")
         Next
         Dim g = Editor()
@@ -84,11 +91,7 @@ Public Class EditSettingsTests
 
     <Fact>
     Sub D9_a_cancelled_save_keeps_the_edits_marked_and_a_failed_one_says_so()
-        local_mode = True
-        M_sub.path_sel()
-        For j = 0 To 9
-            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
-        Next
+        LocalMenu()
         Windows.Put("c:\exact\menu\local\bunrui.csv", "分類")
         Windows.Put("c:\exact\menu\local\Fbunrui.csv", "分類")
         Dim g = Editor()
@@ -114,11 +117,7 @@ Public Class EditSettingsTests
 
     <Fact>
     Sub D9_the_editor_says_when_the_category_file_cannot_be_read()
-        local_mode = True
-        M_sub.path_sel()
-        For j = 0 To 9
-            Windows.Put("c:\exact\menu\local\koumoku" & j & ".csv", "項目名", "主" & j & ",")
-        Next
+        LocalMenu()
         Editor()
         Assert.Contains(Dialogs.Seen, Function(m) m.StartsWith("分類csvデータ読込エラー！"))
         Draritec.My.MyProject.Forms.F_DataGrid1 = Nothing
