@@ -5,7 +5,7 @@ Partial Class F_main_menu
         InitializeComponent()
     End Sub
 
-    'Форма переопределяет dispose для очистки списка компонентов.
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
@@ -14,7 +14,7 @@ Partial Class F_main_menu
         MyBase.Dispose(disposing)
     End Sub
 
-    'Является обязательной для конструктора форм Windows Forms
+    'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
 End Class
