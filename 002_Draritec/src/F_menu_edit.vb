@@ -79,7 +79,7 @@ L0:
         m13_f = L4_p_f And TB13_cp3.Text <> ""
 
         L1_Nam_f = (TB1_koumoku.Text <> "")
-        L4_url_f = (VBStrings.Left(lp, 4).ToLower = "http")
+        L4_url_f = (Microsoft.VisualBasic.Left(lp, 4).ToLower = "http")
         ' As in link_exe: a last part with a dot names a file, without one a folder.
         L4_dfil_f = InStr(Mid(lp, InStrRev(lp, "\") + 1), ".") > 0
         L4_fil_f = L4_dfil_f And System.IO.File.Exists(lp)

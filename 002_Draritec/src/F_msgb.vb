@@ -163,7 +163,7 @@ Public Class F_msgb
 
 
         ' LenB counts bytes, so wide characters count double.
-        moji_n = VBStrings1.LenB(Emsg_t)
+        moji_n = LenB(Emsg_t)
         If moji_n < moji_max * 2 Then
             ' Short text gets 9 px per byte. For example, 20 bytes gives 180 px.
             L_msg.Width = moji_n * moji_hidou
@@ -203,7 +203,7 @@ Public Class F_msgb
             banngou &= moji_t_str(i) & vbCrLf
 
             'max sokutei
-            If VBStrings1.LenB(moji_t_str(i)) > moji_max Then
+            If LenB(moji_t_str(i)) > moji_max Then
 
 
             End If
@@ -354,7 +354,7 @@ L0:
         Dim lnData As Integer
         moji_m = 0
         For lnCount As Integer = 0 To UBound(stArrayData)
-            lnData = VBStrings1.LenB(stArrayData(lnCount))
+            lnData = LenB(stArrayData(lnCount))
             If lnData > moji_m Then
                 moji_m = lnData
             End If
@@ -377,7 +377,7 @@ L0:
         If UBound(stArrayData) <> 0 Then
 
             For lnCount As Integer = 0 To UBound(stArrayData)
-                lnData = Int(VBStrings1.LenB(stArrayData(lnCount)) / orikaesi_n)
+                lnData = Int(LenB(stArrayData(lnCount)) / orikaesi_n)
                 ori_n = ori_n + lnData 'gokei kazu
             Next lnCount
         End If

@@ -32,11 +32,11 @@ Module M_sub
         Dim d_path As String
         On Error GoTo fch_err
         dara_chk = path
-        If VBStrings.Right(path, 1) = "\" Then
+        If Microsoft.VisualBasic.Right(path, 1) = "\" Then
 
             chk_y = True
             If ex_n = 1 Then
-                dara_chk = VBStrings.Left(path, Len(path) - 1)
+                dara_chk = Microsoft.VisualBasic.Left(path, Len(path) - 1)
             End If
         Else
 
@@ -45,8 +45,8 @@ Module M_sub
                 dara_chk = path & "\"
             End If
         End If
-        If VBStrings.Right(path, 1) = "\" Then
-            d_path = VBStrings.Left(path, Len(path) - 1)
+        If Microsoft.VisualBasic.Right(path, 1) = "\" Then
+            d_path = Microsoft.VisualBasic.Left(path, Len(path) - 1)
         Else
             d_path = path
         End If
@@ -201,7 +201,7 @@ fch_err:
         str1 = ""
         str2 = ""
         For cnt = 0 To Len(mn_od)
-            mn_l = M_VBStrings1.LenB(str1)
+            mn_l = LenB(str1)
             str1 = str1 & Mid(mn_od, cnt + 1, 1)
             If mn_l >= max_d - 2 Then
                 Exit For
@@ -286,8 +286,8 @@ E_LP:
     Public Function migi_path(ByVal path_t As String)
         On Error GoTo E_LP
 
-        If VBStrings.Right(path_t, 1) = "\" Then
-            migi_path = VBStrings.Mid(path_t, 1, Len(path_t) - 1)
+        If Microsoft.VisualBasic.Right(path_t, 1) = "\" Then
+            migi_path = Mid(path_t, 1, Len(path_t) - 1)
             Exit Function
 
         End If
@@ -309,7 +309,7 @@ E_LP:
         str2 = ""
         max_l = 8
         For cnt = 0 To Len(hostName)
-            mn_l = M_VBStrings1.LenB(str1)
+            mn_l = LenB(str1)
             If mn_l >= max_l Then
                 Exit For
             End If
@@ -354,11 +354,11 @@ E_LP:
         paso_nget = ""
         If path_t = "" Then Return ""
         Dim pathl As String
-        pathl = VBStrings.Left(path_t, 2)
+        pathl = Microsoft.VisualBasic.Left(path_t, 2)
 
         If pathl = "\\" Then
-            pathl = VBStrings.Mid(path_t, 3, Len(path_t))
-            pathl = VBStrings.Left(pathl, pathl.IndexOf("\"))
+            pathl = Mid(path_t, 3, Len(path_t))
+            pathl = Microsoft.VisualBasic.Left(pathl, pathl.IndexOf("\"))
             Return pathl
         End If
         Return ""
