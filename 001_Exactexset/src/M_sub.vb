@@ -6,11 +6,11 @@ Module M_sub
         Dim d_path As String
         On Error GoTo fch_err
         dara_chk = path
-        If VBStrings.Right(path, 1) = "\" Then
+        If Strings.Right(path, 1) = "\" Then
 
             chk_y = True
             If ex_n = 1 Then
-                dara_chk = VBStrings.Left(path, Len(path) - 1)
+                dara_chk = Strings.Left(path, Len(path) - 1)
             End If
         Else
 
@@ -19,8 +19,8 @@ Module M_sub
                 dara_chk = path & "\"
             End If
         End If
-        If VBStrings.Right(path, 1) = "\" Then
-            d_path = VBStrings.Left(path, Len(path) - 1)
+        If Strings.Right(path, 1) = "\" Then
+            d_path = Strings.Left(path, Len(path) - 1)
         Else
             d_path = path
         End If
