@@ -47,8 +47,7 @@ L0:
 
         ''管理no履歴を呼び込む---------------------------------------------------------
         If File.Exists(kanrino_path) Then
-            Dim get_fp As String = kanrino_path
-            Dim sr1 As New System.IO.StreamReader(get_fp, System.Text.Encoding.GetEncoding("shift_jis"))
+            Dim sr1 As New System.IO.StreamReader(kanrino_path, System.Text.Encoding.GetEncoding("shift_jis"))
             Dim line As String
             ' The first pass only counts lines, and the second pass fills the array. Subtracting
             ' one turns the count into an upper bound: 3 lines give max_kan 2 and kanri_no(0..2).
@@ -92,11 +91,9 @@ L0:
             k2 = False
         End Try
         Dim std As New ArrayList
-        Dim exm As ArrayList
 
         If k1 = True Then
-            exm = New ArrayList(kanri_no)
-            std.AddRange(exm)
+            std.AddRange(New ArrayList(kanri_no))
         End If
         If k2 = True Then
             std.AddRange(kanri_noexm)
@@ -850,8 +847,7 @@ L0:
     Private Sub LB_pan_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_pan.SelectedIndexChanged
         On Error GoTo L0
 
-        Dim str As Integer = SearchItem(LB_pan_s, LB_pan.Text)
-        If str = -1 Then
+        If SearchItem(LB_pan_s, LB_pan.Text) = -1 Then
             ' Clicking a PC adds it to the target list once. A repeat click does nothing because
             ' SearchItem finds the PC already listed.
             Me.LB_pan_s.Items.Add(LB_pan.Text)
@@ -874,7 +870,7 @@ L0:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_pan_cl.Click
+    Private Sub B_pan_cl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_pan_cl.Click
         On Error Resume Next
 
         Me.LB_pan_s.Items.Clear()
@@ -957,8 +953,7 @@ L0:
     Sub syourai_show()
         On Error GoTo L0
         ''''''''''''''''''''未開発機能関連
-        Dim x As Boolean = syourai_f
-        If x = False Then
+        If syourai_f = False Then
             Me.B_nom.Visible = True
             Me.B_nom_e.Visible = True
             Me.B_nom_h.Visible = True
@@ -1052,7 +1047,7 @@ L0:
         On Error Resume Next
 
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
 
         F_help.Show()
@@ -1108,15 +1103,15 @@ L0:
         Dim objSr As New StreamReader(rireki_ex, Encoding.Default)
         Dim strData As String = String.Empty
         k = 0
-        Dim amariong As String
+        Dim rireki_line As String
         While objSr.Peek() >= 0
-            amariong = objSr.ReadLine()
-            If amariong = "" Or amariong = "[Main]" Then
+            rireki_line = objSr.ReadLine()
+            If rireki_line = "" Or rireki_line = "[Main]" Then
             Else
                 ' The blank lines and "[Main]" are skipped, and the first 7 characters of every
                 ' other line are kept. That width matches a prefix plus a 4-digit number, so a
                 ' line starting EXM1234 yields EXM1234.
-                kanri_noex(k) = Strings.Left(amariong, 7)
+                kanri_noex(k) = Strings.Left(rireki_line, 7)
                 k = k + 1
             End If
 
