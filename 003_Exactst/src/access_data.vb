@@ -41,7 +41,6 @@ Module access_data
         If System.IO.File.Exists(ini_path) = True Then
             Dim sr1 As New System.IO.StreamReader(ini_path, System.Text.Encoding.Default)
             Dim ini_tex As String
-            Dim tmp1 As String = String.Empty
             ini_tex = sr1.ReadLine()
             sr1.Close()
             If System.IO.Directory.Exists(ini_tex) = True Then

@@ -34,7 +34,7 @@ Module main_m
         On Error GoTo catchOthers
 
         Dim err_no As String
-        ' err_no is a String; numeric assignments here and at step 13 become "0" and "13".
+        ' err_no is a String; the numbers 0 here and 13 further down are stored as "0" and "13".
         err_no = 0
 
         Dim chkerr_f As Boolean = False
@@ -52,21 +52,19 @@ Module main_m
         '２重起動の防止
         err_no = "1"
         ' At most 20 kill rounds, 100 ms apart, about 2 seconds, before giving up.
-        Dim icheckcount_flag As Integer = 20
+        Dim icheckcount_max As Integer = 20
 Retry:
         Threading.Thread.Sleep(100)
         For Each p As Process In System.Diagnostics.Process.GetProcesses()
             Dim namax As String = p.ProcessName
             'プロセス名がDraritec.exe
 
-            Dim seekString = "Draritec"
-
             ' Only a process named exactly Draritec starts a kill round.
-            If namax <> seekString Then
+            If namax <> "Draritec" Then
                 Continue For
             End If
 
-            If i_c >= icheckcount_flag Then
+            If i_c >= icheckcount_max Then
                 MsgBox("Exact Menuのメインプログラム（Draritec.exe）が既に起動していたので、強制終了を試みましたが、終了出来ませんでした。" & vbCrLf & "本プログラムExact_st.exeを終了します。")
                 'アプリケーションを終了
                 End
@@ -178,9 +176,9 @@ Retry:
         Dim sMenu_fname As String = "c:\exact\menu\Draritec.exe"
         If System.IO.File.Exists(sMenu_fname) = True Then
             err_no = 13
-            ' Style 1 shows the menu window normally with focus; Shell returns without waiting for
-            ' it.
-            Call Shell(sMenu_fname, 1)
+            ' NormalFocus shows the menu window normally with focus; Shell returns without waiting
+            ' for it.
+            Call Shell(sMenu_fname, AppWinStyle.NormalFocus)
         Else
             MsgBox("Exactメニューを起動出来ません。" + sMenu_fname + "がありません。")
 
@@ -196,7 +194,7 @@ Retry:
 catchOthers:
         'エラーが発生したら、エラーの内容を表示する
         MsgBox("Exactメニュースタートエラーしました。err no." & err_no)
-        ' Step 10 is the copy: after its message the start goes on with the menu already in
+        ' err_no 10 is the copy: after its message the start goes on with the menu already in
         ' c:\exact\menu. Resuming before On Error Resume Next keeps catchOthers for the later steps.
         If err_no = "10" Then Resume Next
         On Error Resume Next
