@@ -110,7 +110,7 @@ msgerr:
         ' Sized here so the arrays exist before the first read. dg_clear resizes arrCsvData again
         ' before every read.
         arrCsvData_b = New String(1, 9) {} '項目buファイル配列 項目3種設定分
-        arrCsvData = New String(9, 20, 20) {} '項目ファイル配列
+        arrCsvData = New String(ARR1, ARR2, ARR3) {} '項目ファイル配列
 
         Me.ShowInTaskbar = False
         dg_column_nset()

@@ -44,7 +44,7 @@ Public Class F_fmenu
 
     Sub listbox_make()
         On Error Resume Next
-        ReDim dim_listboxs(9)
+        ReDim dim_listboxs(kosu)
 
         Me.SuspendLayout()
         Dim z, Y As Integer
@@ -101,7 +101,7 @@ Public Class F_fmenu
 
     Public Sub label_make()
         On Error GoTo E_RR
-        ReDim dim_labels(9)
+        ReDim dim_labels(kosu)
         Me.SuspendLayout()
         Dim z As Integer
         Dim x As Integer

@@ -49,17 +49,17 @@ Partial Public Class F_main_menu
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
 
             Me.TopMost = True
-            emsg_t = "Exact Menuを終了します！"
+            Emsg_t = "Exact Menuを終了します！"
             If emenucl_f = True Then
-                exact_mbs = False
+                Exact_mbs = False
             Else
-                exact_mbs = True
+                Exact_mbs = True
             End If
-            eb_num = 2
-            Call exact_msgbox()
+            Eb_num = 2
+            Call Exact_msgbox()
 
-            ' exact_msg = 2 keeps the program running. Any other result goes to end_pro.
-            If exact_msg = 2 Then
+            ' Exact_msg = 2 keeps the program running. Any other result goes to end_pro.
+            If Exact_msg = 2 Then
                 Exit Sub
             Else
                 end_pro()
@@ -534,14 +534,14 @@ ERR:
 
     Private Sub TSS01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSS01.Click
         On Error Resume Next
-        emsg_t = "Exact Menuを休止します。Exact Menuを起動するにはタスクトレイのExactアイコンをクリックして下さい。"
+        Emsg_t = "Exact Menuを休止します。Exact Menuを起動するにはタスクトレイのExactアイコンをクリックして下さい。"
         If emenucl_f = True Then
-            exact_mbs = False
+            Exact_mbs = False
         Else
-            exact_mbs = True
+            Exact_mbs = True
         End If
-        eb_num = 1
-        Call exact_msgbox()
+        Eb_num = 1
+        Call Exact_msgbox()
 
         ' Pausing only hides the form. A tray click shows it again.
         Me.Visible = False

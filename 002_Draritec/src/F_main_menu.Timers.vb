@@ -2,7 +2,7 @@ Partial Public Class F_main_menu
     Inherits System.Windows.Forms.Form
 
     Private Sub Tm_clkl1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tm_clkl1.Tick
-On Error GoTo ERR
+        On Error GoTo ERR
         Dim c As ToolStripMenuItem
 
         ' The timer turns itself off first, so each arming gives at most one launch, and an error
@@ -41,7 +41,7 @@ ERR:
         TS801.MouseMove, TS802.MouseMove, TS803.MouseMove, TS804.MouseMove, TS805.MouseMove, TS806.MouseMove, TS807.MouseMove, TS808.MouseMove, TS809.MouseMove, TS810.MouseMove, TS811.MouseMove, TS812.MouseMove, TS813.MouseMove, TS814.MouseMove, TS815.MouseMove, TS816.MouseMove, TS817.MouseMove, TS818.MouseMove, TS819.MouseMove, _
         TS901.MouseMove, TS902.MouseMove, TS903.MouseMove, TS904.MouseMove, TS905.MouseMove, TS906.MouseMove, TS907.MouseMove, TS908.MouseMove, TS909.MouseMove, TS910.MouseMove, TS911.MouseMove, TS912.MouseMove, TS913.MouseMove, TS914.MouseMove, TS915.MouseMove, TS916.MouseMove, TS917.MouseMove, TS918.MouseMove, TS919.MouseMove, _
         TSM0.MouseMove, TSM1.MouseMove, TSM2.MouseMove, TSM3.MouseMove, TSM4.MouseMove, TSM5.MouseMove, TSM6.MouseMove, TSM7.MouseMove, TSM8.MouseMove, TSM9.MouseMove, TSMF.MouseMove, TSMS.MouseMove
-On Error Resume Next
+        On Error Resume Next
         If clkl_f = False Then Exit Sub
         Tm_clkl1.Enabled = False
         If sender.Name Like "TSM[0-9S]" Then Exit Sub
@@ -53,7 +53,7 @@ On Error Resume Next
     ''' stops the launch in the tick.
     ''' </summary>
     Function clkl_int()
-On Error GoTo ERR
+        On Error GoTo ERR
         clkl_int = True
         If (Control.ModifierKeys And Keys.Alt) = Keys.Alt And m_int = 1 Then
             clkl_int = False
@@ -74,7 +74,7 @@ ERR:
         On Error Resume Next
     End Function
     Private Sub Tm_server_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tm_server.Tick
-On Error Resume Next
+        On Error Resume Next
         Call server_path_p(False)
         Call e_status_put()
         If Not Exact_External_sta Then
@@ -86,11 +86,11 @@ On Error Resume Next
     End Sub
 
     Private Sub VerHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerHelpToolStripMenuItem.Click
-On Error Resume Next
+        On Error Resume Next
         F_Splash_FM.Show()
     End Sub
     Private Sub TM_restart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TM_restart.Click
-On Error Resume Next
+        On Error Resume Next
         ExactMenu_restart("", True, False)
     End Sub
     Private Sub ExactMenu終了ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExactMenu終了ToolStripMenuItem.Click
@@ -103,7 +103,7 @@ On Error Resume Next
     End Sub
 
     Sub Menu_RM_Show()
-On Error GoTo ERR
+        On Error GoTo ERR
         Dim str As String
         If local_mode Then
             str = "Local  "
@@ -134,18 +134,18 @@ ERR:
         Next
     End Function
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-On Error Resume Next
+        On Error Resume Next
         ' Auto-hide every m_hidet ms, unless the pointer is on the menu.
         If menu_ahide And Not menu_mon() Then hide_p()
     End Sub
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
-On Error Resume Next
+        On Error Resume Next
         ' Timer1 started this on a mouse press: a press off the menu hides it.
         Timer3.Enabled = False
         If Not menu_mon() Then hide_p()
     End Sub
     Private Sub T_kaizoudo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_kaizoudo.Tick
-On Error Resume Next
+        On Error Resume Next
         ' Timer1's edge zones follow the screen size; after a change from the start size the
         ' menu opens at the resize position.
         Call kaizoudo1()
@@ -162,7 +162,7 @@ On Error Resume Next
     End Sub
 
     Private Sub TSMM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMM.Click
-On Error GoTo ERR
+        On Error GoTo ERR
         Dim msg As String = Environment.NewLine & Environment.NewLine & "本メッセージは表示しない設定も可能です。"
         Timer3.Enabled = False
         ' The stored setting is written as the opposite of the current mode before dmenu_cheange
@@ -188,7 +188,7 @@ ERR:
     End Sub
 
     Private Sub TSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMS.Click
-On Error Resume Next
+        On Error Resume Next
         Emsg_t = "このメニューを実行しているパソコン名を表示しています。" & vbCrLf & "リモートデスクトップ側でも、Exact Menuを実行している時に判別出来ます。"
         Exact_mbs = Not emenucl_f
         Eb_num = 1
@@ -196,11 +196,11 @@ On Error Resume Next
         hide_p()
     End Sub
     Private Sub TSMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSMF.Click
-On Error Resume Next
+        On Error Resume Next
         F_fmenu.Show()
     End Sub
     Private Sub 設定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 設定ToolStripMenuItem.Click
-On Error Resume Next
+        On Error Resume Next
         F_system_set.Show()
     End Sub
     ''' <summary>

@@ -46,7 +46,7 @@ Public Class F_mode
 
         spath.Text = server_p
 
-        If Local_mode Then
+        If local_mode Then
             RB_local.Checked = True
             B_chk.Enabled = False
             spath.Enabled = False
@@ -107,7 +107,7 @@ L0:
 
             enp_fmake("C:\exact\server_p.ini")
             ' Each pass blocks the UI thread for 2 seconds, and the form does not repaint during
-            ' that time. The loop only repeats through Continue Do, when Local_mode is still set
+            ' that time. The loop only repeats through Continue Do, when local_mode is still set
             ' and the retry prompt is not answered with 2.
             spath_chk(True)
             server_path_p(False)
@@ -143,9 +143,9 @@ L0:
 
             End If
 
-            ' Local_mode being set after server_path_p passes counts as a failed check. Only the
+            ' local_mode being set after server_path_p passes counts as a failed check. Only the
             ' Else branch returns True and reloads from the server.
-            If Local_mode Then
+            If local_mode Then
                 Emsg_t = "パス、またはファイルが異常です。！リトライしますか？"
                 Exact_mbs = Not emenucl_f
                 Eb_num = 2
@@ -341,14 +341,14 @@ L0:
                      "リモートメニューの編集にはパスワードが必要です。" + vbCrLf + vbCrLf
 
         ' Local mode skips the password. Remote mode requires pass_chk to return True.
-        If Local_mode Then
+        If local_mode Then
             r_msg1 = "★現在モード：【Local Mode】" + vbCrLf
         Else
             r_msg1 = "★現在モード：【Remote Mode】" + vbCrLf
 
         End If
 
-        If Local_mode Then
+        If local_mode Then
             r_msg2 = ""
         Else
             r_msg2 = "★現在サーバーパス：【" + server_p + " 】" + vbCrLf
@@ -363,7 +363,7 @@ L0:
         If Exact_msg = 1 Then
 
 
-            If Local_mode Then
+            If local_mode Then
                 Emsg_t = "OKボタンを操作してしばらくお待ち下さい。"
                 Exact_mbs = Not emenucl_f
                 Eb_num = 1
@@ -472,7 +472,7 @@ L0:
         Finally
             If fs IsNot Nothing Then
                 fs.Close()
-                DirectCast(fs, IDisposable).Dispose()
+                fs.Dispose()
             End If
         End Try
 

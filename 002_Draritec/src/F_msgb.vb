@@ -331,11 +331,11 @@ L1:
         On Error GoTo L0
         ' The delay is clamped to 50–5000 ms. Zero gives 500 ms, and negative values give 50 ms.
         If Eb_tim = 0 Then
-            T_mouse_waite.Interval = 500
-        ElseIf Eb_tim > 5000 Then
-            T_mouse_waite.Interval = 5000
-        ElseIf Eb_tim < 50 Then
-            T_mouse_waite.Interval = 50
+            T_mouse_waite.Interval = Eb_timd
+        ElseIf Eb_tim > Eb_tim_max Then
+            T_mouse_waite.Interval = Eb_tim_max
+        ElseIf Eb_tim < Eb_tim_min Then
+            T_mouse_waite.Interval = Eb_tim_min
         Else
             T_mouse_waite.Interval = Eb_tim
         End If

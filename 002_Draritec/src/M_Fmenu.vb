@@ -13,12 +13,12 @@ Module M_Fmenu
         ' ReDim without Preserve clears earlier data, and the reads below index straight into
         ' these bounds. Categories run 0 to 9, item rows 0 to 19, columns 0 to 12, matching
         ' Fbunrui_max, Fkoumoku_max and Fkoumokuk_max.
-        ReDim Fbunrui_d(9)
-        ReDim Fbunrui_dl(9)
-        ReDim Fr_max(9)
-        ReDim Fc_max(9)
-        ReDim Fkoumoku_d(9, 19, 12)
-        ReDim Fkoumoku_dl(9, 19, 12)
+        ReDim Fbunrui_d(Fbunrui_max)
+        ReDim Fbunrui_dl(Fbunrui_max)
+        ReDim Fr_max(Fbunrui_max)
+        ReDim Fc_max(Fbunrui_max)
+        ReDim Fkoumoku_d(Fbunrui_max, Fkoumoku_max, Fkoumokuk_max)
+        ReDim Fkoumoku_dl(Fbunrui_max, Fkoumoku_max, Fkoumokuk_max)
         ' True reads from sys_path into the _d arrays, and False reads from sys_pathl into the _dl
         ' arrays.
         Fbunrui_read(True)
@@ -296,9 +296,9 @@ Err0:
     Sub FMAX_K()
         Dim j, i, kc As Integer
         On Error Resume Next
-        For j = 0 To 9
+        For j = 0 To Fbunrui_max
             kc = 0
-            For i = 0 To 19
+            For i = 0 To Fkoumoku_max
                 ' In VB, a Nothing string compares equal to "", so rows that were never read count
                 ' as empty.
                 If Fkoumoku_d(j, Fkoumoku_max - i, 0) <> "" Then

@@ -143,7 +143,7 @@ ex1:
                 System.IO.Directory.CreateDirectory(copatht(bun_n, kou_n, 8))
 
             End If
-            Call Draritec.fol_cop(copatht(bun_n, kou_n, 7), copatht(bun_n, kou_n, 8))
+            Call fol_cop(copatht(bun_n, kou_n, 7), copatht(bun_n, kou_n, 8))
 
         Else
 
@@ -261,11 +261,11 @@ skiperor:
         Dim d_folder As String
         Dim s_folder As String
         Dim TargetFolder As String
-        Dim obj As Object
+        Dim fso As Object
 
         On Error Resume Next
 
-        obj = CreateObject("Scripting.FileSystemObject")
+        fso = CreateObject("Scripting.FileSystemObject")
 
         d_folder = Right(CStr(l_path), Len(l_path) - InStrRev(l_path, "\"))
 
@@ -273,9 +273,9 @@ skiperor:
 
         s_folder = l_path
 
-        obj.CopyFolder(s_path, s_folder)
+        fso.CopyFolder(s_path, s_folder)
 
-        obj = Nothing
+        fso = Nothing
 
     End Sub
 
