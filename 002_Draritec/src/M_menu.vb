@@ -103,7 +103,7 @@ Module M_menu
 
         ' Eight spaces, the same width bunrui_st gives to a name whose LenB is 0. Unused
         ' categories therefore get a blank caption of that width.
-        padd = New String(CType(" ", Char), 8)
+        padd = New String(" "c, 8)
         ' Runs from the first unfilled slot to 9. When the file had ten lines, c is already 10 and
         ' the body does not run. An empty file pads all ten slots.
         For r = c To 9
@@ -140,7 +140,7 @@ L0:
 
         If LenB(b_name) < 8 Then                '８バイト以下なら右側にスペースを入れる
             ' The number of spaces is 8 minus LenB(b_name); a name with LenB 6 gets 2.
-            data = New String(CType(" ", Char), 8 - LenB(b_name))
+            data = New String(" "c, 8 - LenB(b_name))
             bunrui_st = b_name & data
             Exit Function
         End If

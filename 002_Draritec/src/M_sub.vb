@@ -196,10 +196,9 @@ fch_err:
         On Error Resume Next
         Dim mn_l As Integer
         Dim cnt As Integer
-        Dim str1, str2 As String
+        Dim str1 As String
 
         str1 = ""
-        str2 = ""
         For cnt = 0 To Len(mn_od)
             mn_l = LenB(str1)
             str1 = str1 & Mid(mn_od, cnt + 1, 1)
@@ -207,17 +206,16 @@ fch_err:
                 Exit For
             End If
         Next
-        str2 = str1
 
-        Return str2
+        Return str1
     End Function
 
     Public Sub ini_fread()
         On Error GoTo E_LP
 
         If geti("m_mousek") = "" Then
-            m_mousek = 10
-            puti("m_mousek", 10)
+            m_mousek = m_mousekd
+            puti("m_mousek", m_mousekd)
         Else
             m_mousek = geti("m_mousek")
         End If
@@ -228,12 +226,12 @@ fch_err:
             m_int = geti("m_int")
         End If
         If geti("t_pos") = "" Then
-            t_pos = 0
+            t_pos = t_posd
         Else
             t_pos = geti("t_pos")
         End If
         If geti("y_pos") = "" Then
-            y_pos = 30
+            y_pos = y_posd
         Else
             y_pos = geti("y_pos")
         End If
@@ -329,25 +327,25 @@ E_LP:
     End Sub
     Public Function MENU_SIZE()
         On Error Resume Next
-        Dim szz1 As Integer
-        Dim szz2 As Object
-        Dim szz3 As Integer
-        Dim szz4 As System.Text.Encoding
-        Dim szz5 As Integer
-        Dim szz6 As String
-        szz3 = 6
-        szz6 = CStr(F_main_menu.TSMM.Text) & CStr(F_main_menu.TSMF.Text) & _
-            CStr(F_main_menu.TSM0.Text) & CStr(F_main_menu.TSM1.Text) & CStr(F_main_menu.TSM2.Text) & CStr(F_main_menu.TSM3.Text) & _
-            CStr(F_main_menu.TSM4.Text) & CStr(F_main_menu.TSM5.Text) & CStr(F_main_menu.TSM6.Text) & CStr(F_main_menu.TSM7.Text) & _
-            CStr(F_main_menu.TSM8.Text) & CStr(F_main_menu.TSM9.Text) & CStr(F_main_menu.TSMS.Text)
+        Dim byte_cnt As Integer
+        Dim menu_w As Object
+        Dim char_w As Integer
+        Dim sjis As System.Text.Encoding
+        Dim menu_add As Integer
+        Dim menu_txt As String
+        char_w = 6
+        menu_txt = F_main_menu.TSMM.Text & F_main_menu.TSMF.Text & _
+            F_main_menu.TSM0.Text & F_main_menu.TSM1.Text & F_main_menu.TSM2.Text & F_main_menu.TSM3.Text & _
+            F_main_menu.TSM4.Text & F_main_menu.TSM5.Text & F_main_menu.TSM6.Text & F_main_menu.TSM7.Text & _
+            F_main_menu.TSM8.Text & F_main_menu.TSM9.Text & F_main_menu.TSMS.Text
 
-        szz4 = System.Text.Encoding.GetEncoding("Shift_JIS")
-        szz1 = szz4.GetByteCount(szz6)
+        sjis = System.Text.Encoding.GetEncoding("Shift_JIS")
+        byte_cnt = sjis.GetByteCount(menu_txt)
 
-        szz5 = szz3 * 14 * 3 'メニュー大きさ　special
-        szz2 = (szz1 * szz3) + szz5
-        m_sizey = szz2
-        Return szz2
+        menu_add = char_w * 14 * 3 'メニュー大きさ　special
+        menu_w = (byte_cnt * char_w) + menu_add
+        m_sizey = menu_w
+        Return menu_w
     End Function
     Public Function paso_nget(ByVal path_t As String)
         On Error GoTo E_LP
