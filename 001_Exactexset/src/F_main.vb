@@ -93,7 +93,7 @@ L0:
         Dim std As New ArrayList
 
         If k1 = True Then
-            std.AddRange(New ArrayList(kanri_no))
+            std.AddRange(kanri_no)
         End If
         If k2 = True Then
             std.AddRange(kanri_noexm)
